@@ -98,7 +98,6 @@ Namespace Stimulsoft.Report
             Dim table As DataTable = If(bandSource Is Nothing, Nothing, FindTable(bandSource))
             If table Is Nothing Then Exit Sub
             Using bmp As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(bmp)
-                g.PageUnit = GraphicsUnit.Millimeter
                 For Each row As DataRow In table.Rows
                     If row.RowState = DataRowState.Deleted Then Continue For
                     Dim placed As New List(Of Components.StiText)
@@ -138,23 +137,29 @@ Namespace Stimulsoft.Report
         ''' <summary>The height in centimetres of a text's lines, blank ones included, at its width.</summary>
         Private Shared Function TextHeight(ByVal g As Graphics, ByVal t As Components.StiText) As Single
             Dim height As Single = 0
-            For Each line As String In t.Text.Replace(vbCr, "").Split(ControlChars.Lf)
-                height += g.MeasureString(If(line = "", " ", line), t.Font, New SizeF(t.Bounds.Width * 10, 10000), t.Format()).Height
-            Next
-            Return height / 10
+            Using font As Font = t.FontAt(96)
+                For Each line As String In t.Text.Replace(vbCr, "").Split(ControlChars.Lf)
+                    height += g.MeasureString(If(line = "", " ", line), font, New SizeF(t.Bounds.Width * 96 / 2.54!, 100000), t.Format()).Height
+                Next
+            End Using
+            Return height / (96 / 2.54!)
         End Function
 
-        ''' <summary>One rendered page drawn on a white A4 bitmap at the given resolution.</summary>
+        ''' <summary>
+        ''' One rendered page drawn on a white A4 bitmap at the given resolution, in pixels: libgdiplus
+        ''' neither draws in millimetres nor scales fonts by a bitmap's resolution.
+        ''' </summary>
         Friend Function PageImage(ByVal page As List(Of Components.StiText), ByVal dpi As Single) As Bitmap
-            Dim bmp As New Bitmap(CInt(PageWidth / 2.54 * dpi), CInt(PageHeight / 2.54 * dpi))
-            bmp.SetResolution(dpi, dpi)
+            Dim scale As Single = dpi / 2.54!
+            Dim bmp As New Bitmap(CInt(PageWidth * scale), CInt(PageHeight * scale))
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
-                g.PageUnit = GraphicsUnit.Millimeter
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 For Each t As Components.StiText In page
                     Dim r As RectangleF = t.Bounds
-                    g.DrawString(t.Text, t.Font, Brushes.Black, New RectangleF(r.X * 10, r.Y * 10, r.Width * 10, r.Height * 10), t.Format())
+                    Using font As Font = t.FontAt(dpi)
+                        g.DrawString(t.Text, font, Brushes.Black, New RectangleF(r.X * scale, r.Y * scale, r.Width * scale, r.Height * scale), t.Format())
+                    End Using
                 Next
             End Using
             Return bmp
@@ -228,6 +233,10 @@ Namespace Stimulsoft.Report.Components
 
         Friend Function Clone() As StiText
             Return CType(MemberwiseClone(), StiText)
+        End Function
+
+        Friend Function FontAt(ByVal dpi As Single) As Font
+            Return New Font(Font.FontFamily, Font.SizeInPoints * dpi / 72, Font.Style, GraphicsUnit.Pixel)
         End Function
 
         Friend Function Format() As StringFormat
