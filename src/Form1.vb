@@ -211,6 +211,8 @@ Public Class Form1
 
         ' ذخیره گزارشها 
         pdf_export.ExportPdf(StiReport1, fil_save.FileName)
+        ' As after the print, the next print or export renders again with the current text and rows.
+        StiReport1.ResetRenderedState()
 
         ' Opens Explorer on the folder with the saved file selected.
         Process.Start("explorer.exe", "/select," & path)
@@ -275,6 +277,7 @@ Public Class Form1
 
         ' ذخیره گزارشها 
         word_export.ExportWord(StiReport1, fil_save.FileName)
+        StiReport1.ResetRenderedState()
 
         Process.Start("explorer.exe", "/select," & path)
     End Sub
