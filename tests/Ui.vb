@@ -59,9 +59,13 @@ Friend Module Ui
         dialog.Close()
     End Sub
 
-    ''' <summary>Types keys, as xdotool names them, into the focused control.</summary>
-    Public Sub PressKeys(ByVal keys As String)
-        Dim xdotool As Process = Process.Start("xdotool", "key " & keys)
+    ''' <summary>
+    ''' Types keys, as xdotool names them, into the focused control, with the pointer over it:
+    ''' with no window manager, X sends the keys to the window under the pointer.
+    ''' </summary>
+    Public Sub PressKeys(ByVal focused As Control, ByVal keys As String)
+        Dim point As Point = focused.PointToScreen(New Point(2, 2))
+        Dim xdotool As Process = Process.Start("xdotool", String.Format("mousemove {0} {1} key {2}", point.X, point.Y, keys))
         While Not xdotool.HasExited
             Application.DoEvents()
         End While
