@@ -36,11 +36,11 @@ End Class
 Friend Module Ui
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "azemoon-tests")
 
-    ''' <summary>A shown Form1 whose Setting.ini, beside it in a folder of the tests, holds the given text or is absent.</summary>
+    ''' <summary>A shown Form1 whose Setting.ini, in an emptied folder of the tests, holds the given text or is absent.</summary>
     Public Function NewForm(Optional ByVal settings As String = Nothing) As Form1
+        If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
         Directory.CreateDirectory(Folder)
         inipath = Folder + "\Setting.ini"
-        File.Delete(Path.Combine(Folder, "Setting.ini"))
         If settings IsNot Nothing Then File.WriteAllText(Path.Combine(Folder, "Setting.ini"), settings)
         Dim form As New Form1()
         form.Show()
