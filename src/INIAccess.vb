@@ -9,16 +9,10 @@ Public Class INIAccess
     ''' </summary>
     Public Function INIRead(ByVal INIPath As String, ByVal SectionName As String, ByVal KeyName As String, ByVal DefaultValue As String) As String
         If Not File.Exists(INIPath) Then Return DefaultValue
-        Dim inSection As Boolean = False
-        For Each line As String In File.ReadAllLines(INIPath, Encoding.UTF8)
-            Dim t As String = line.Trim()
-            If t.StartsWith("[") AndAlso t.EndsWith("]") Then
-                inSection = String.Equals(t.Substring(1, t.Length - 2).Trim(), SectionName, StringComparison.OrdinalIgnoreCase)
-            ElseIf inSection AndAlso t.Contains("=") AndAlso String.Equals(t.Substring(0, t.IndexOf("=")).Trim(), KeyName, StringComparison.OrdinalIgnoreCase) Then
-                Return t.Substring(t.IndexOf("=") + 1).Trim()
-            End If
-        Next
-        Return DefaultValue
+        Dim lines As New List(Of String)(File.ReadAllLines(INIPath, Encoding.UTF8))
+        Dim keyLine As Integer = Find(lines, SectionName, KeyName, Nothing)
+        If keyLine = -1 Then Return DefaultValue
+        Return lines(keyLine).Substring(lines(keyLine).IndexOf("=") + 1).Trim()
     End Function
 
     ''' <summary>
@@ -27,26 +21,37 @@ Public Class INIAccess
     Public Sub INIWrite(ByVal INIPath As String, ByVal SectionName As String, ByVal KeyName As String, ByVal Value As String)
         Dim lines As New List(Of String)
         If File.Exists(INIPath) Then lines.AddRange(File.ReadAllLines(INIPath, Encoding.UTF8))
-        Dim sectionEnd As Integer = -1
+        Dim sectionEnd As Integer
+        Dim keyLine As Integer = Find(lines, SectionName, KeyName, sectionEnd)
+        If keyLine <> -1 Then
+            lines(keyLine) = KeyName & "=" & Value
+        Else
+            If sectionEnd = -1 Then
+                lines.Add("[" & SectionName & "]")
+                sectionEnd = lines.Count
+            End If
+            lines.Insert(sectionEnd, KeyName & "=" & Value)
+        End If
+        File.WriteAllLines(INIPath, lines, Encoding.UTF8)
+    End Sub
+
+    ''' <summary>
+    ''' The line of Key under [Section], or -1; SectionEnd is the line after the section's last entry, or -1 without the section.
+    ''' </summary>
+    Private Shared Function Find(ByVal lines As List(Of String), ByVal SectionName As String, ByVal KeyName As String, ByRef SectionEnd As Integer) As Integer
         Dim inSection As Boolean = False
+        SectionEnd = -1
         For i As Integer = 0 To lines.Count - 1
             Dim t As String = lines(i).Trim()
             If t.StartsWith("[") AndAlso t.EndsWith("]") Then
                 inSection = String.Equals(t.Substring(1, t.Length - 2).Trim(), SectionName, StringComparison.OrdinalIgnoreCase)
-                If inSection Then sectionEnd = i + 1
+                If inSection Then SectionEnd = i + 1
             ElseIf inSection AndAlso t.Contains("=") AndAlso String.Equals(t.Substring(0, t.IndexOf("=")).Trim(), KeyName, StringComparison.OrdinalIgnoreCase) Then
-                lines(i) = KeyName & "=" & Value
-                File.WriteAllLines(INIPath, lines, Encoding.UTF8)
-                Exit Sub
+                Return i
             ElseIf inSection AndAlso t <> "" Then
-                sectionEnd = i + 1
+                SectionEnd = i + 1
             End If
         Next
-        If sectionEnd = -1 Then
-            lines.Add("[" & SectionName & "]")
-            sectionEnd = lines.Count
-        End If
-        lines.Insert(sectionEnd, KeyName & "=" & Value)
-        File.WriteAllLines(INIPath, lines, Encoding.UTF8)
-    End Sub
+        Return -1
+    End Function
 End Class

@@ -27,8 +27,7 @@ Public Class ReportTests
     End Function
 
     Private Shared Function NewFile(ByVal extension As String) As String
-        Dim file As String = Path.Combine(Folder, Guid.NewGuid().ToString("N") & extension)
-        Return file
+        Return Path.Combine(Folder, Guid.NewGuid().ToString("N") & extension)
     End Function
 
     <Fact>
