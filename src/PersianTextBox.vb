@@ -175,7 +175,8 @@ Imports System.Drawing.Drawing2D
     End Function
     ''' <summary>
     ''' Spells a number in up to five three-digit groups: trillion, billion, million, thousand,
-    ''' units. The sign is dropped, and more than 15 digits gives a fixed phrase instead.
+    ''' units. The sign and any fraction are dropped, and more than 15 digits gives a fixed phrase
+    ''' instead.
     ''' </summary>
     Function Adad_to_text(ByVal Number As Double) As String
         Dim c As Boolean
@@ -185,13 +186,13 @@ Imports System.Drawing.Drawing2D
         Dim I, K As Byte
         Dim S As String
 
-        If Number = 0 Then Return "صفر"
+        If Fix(Number) = 0 Then Return "صفر"
         If Number < 0 Then
             Number *= -1
         Else
             Number = Number
         End If
-        S = Trim(Str(Number))
+        S = Trim(Str(Fix(Number)))
         K = CByte(Len(S))
         If K > 15 Then Return "بسيار بزرگ"
 

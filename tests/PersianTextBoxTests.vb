@@ -87,6 +87,10 @@ Public Class PersianTextBoxTests
         Assert.Equal("دو هزار و پانصد ریال", box.String_Value())
         Assert.Equal("دو هزار و پانصد تومان", box.String_Value("تومان"))
         box.DigitGrouping = False
+        box.Text = "1234.5"
+        Assert.Equal("يك هزار و دويست و سي و چهار", box.StringValue)
+        box.Text = "0.5"
+        Assert.Equal("صفر", box.StringValue)
         box.Text = "  متن  "
         Assert.Equal("متن", box.TrimText)
     End Sub
