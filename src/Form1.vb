@@ -64,36 +64,36 @@ Public Class Form1
             Exit Sub
         End If
 
-        Dim txt_st As New Stimulsoft.Report.Components.StiText
+        Dim txt_st As StiText
 
         ' These names must match components in the report layout; the same nine fields are filled
         ' again in each export handler.
         txt_st = StiReport1.GetComponentByName("Text_edare")
-        CType(txt_st, StiText).Text = Txt_edare.Text
+        txt_st.Text = Txt_edare.Text
 
         txt_st = StiReport1.GetComponentByName("Text_madrase")
-        CType(txt_st, StiText).Text = Txt_madrase.Text
+        txt_st.Text = Txt_madrase.Text
 
         txt_st = StiReport1.GetComponentByName("Text_dars")
-        CType(txt_st, StiText).Text = "نام درس: " & Txt_darss.Text
+        txt_st.Text = "نام درس: " & Txt_darss.Text
 
         txt_st = StiReport1.GetComponentByName("Text_reshte")
-        CType(txt_st, StiText).Text = "رشته: " & Txt_reshte.Text
+        txt_st.Text = "رشته: " & Txt_reshte.Text
 
         txt_st = StiReport1.GetComponentByName("Text_date")
-        CType(txt_st, StiText).Text = Txt_date.Text
+        txt_st.Text = Txt_date.Text
 
         txt_st = StiReport1.GetComponentByName("Text_time")
-        CType(txt_st, StiText).Text = Txt_time.Text
+        txt_st.Text = Txt_time.Text
 
         txt_st = StiReport1.GetComponentByName("Text_modat")
-        CType(txt_st, StiText).Text = Txt_modat.Text & " دقیقه"
+        txt_st.Text = Txt_modat.Text & " دقیقه"
 
         txt_st = StiReport1.GetComponentByName("Text_dabir")
-        CType(txt_st, StiText).Text = Txt_dabir.Text
+        txt_st.Text = Txt_dabir.Text
 
         txt_st = StiReport1.GetComponentByName("Text_paye")
-        CType(txt_st, StiText).Text = "پایه: " & Txt_paye.Text
+        txt_st.Text = "پایه: " & Txt_paye.Text
 
         StiReport1.Show(True)
         ' Clears the rendered pages so the next print or export renders again with the current
@@ -155,33 +155,33 @@ Public Class Form1
             Exit Sub
         End If
 
-        Dim txt_st As New Stimulsoft.Report.Components.StiText
+        Dim txt_st As StiText
         txt_st = StiReport1.GetComponentByName("Text_edare")
-        CType(txt_st, StiText).Text = Txt_edare.Text
+        txt_st.Text = Txt_edare.Text
 
         txt_st = StiReport1.GetComponentByName("Text_madrase")
-        CType(txt_st, StiText).Text = Txt_madrase.Text
+        txt_st.Text = Txt_madrase.Text
 
         txt_st = StiReport1.GetComponentByName("Text_dars")
-        CType(txt_st, StiText).Text = "نام درس: " & Txt_darss.Text
+        txt_st.Text = "نام درس: " & Txt_darss.Text
 
         txt_st = StiReport1.GetComponentByName("Text_reshte")
-        CType(txt_st, StiText).Text = "رشته: " & Txt_reshte.Text
+        txt_st.Text = "رشته: " & Txt_reshte.Text
 
         txt_st = StiReport1.GetComponentByName("Text_date")
-        CType(txt_st, StiText).Text = Txt_date.Text
+        txt_st.Text = Txt_date.Text
 
         txt_st = StiReport1.GetComponentByName("Text_time")
-        CType(txt_st, StiText).Text = Txt_time.Text
+        txt_st.Text = Txt_time.Text
 
         txt_st = StiReport1.GetComponentByName("Text_modat")
-        CType(txt_st, StiText).Text = Txt_modat.Text & " دقیقه"
+        txt_st.Text = Txt_modat.Text & " دقیقه"
 
         txt_st = StiReport1.GetComponentByName("Text_dabir")
-        CType(txt_st, StiText).Text = Txt_dabir.Text
+        txt_st.Text = Txt_dabir.Text
 
         txt_st = StiReport1.GetComponentByName("Text_paye")
-        CType(txt_st, StiText).Text = "پایه: " & Txt_paye.Text
+        txt_st.Text = "پایه: " & Txt_paye.Text
 
         Dim myfont As New Font("b nazanin", 12)
         ' Only the exports set this font, and the setting stays on the report for the later print.
@@ -207,15 +207,13 @@ Public Class Form1
         ' ایجاد گزارش
         StiReport1.Render()
 
-        Dim path As String = fil_save.FileName
-
         ' ذخیره گزارشها 
         pdf_export.ExportPdf(StiReport1, fil_save.FileName)
         ' As after the print, the next print or export renders again with the current text and rows.
         StiReport1.ResetRenderedState()
 
         ' Opens Explorer on the folder with the saved file selected.
-        Process.Start("explorer.exe", "/select," & path)
+        Process.Start("explorer.exe", "/select," & fil_save.FileName)
     End Sub
 
     Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
@@ -223,34 +221,34 @@ Public Class Form1
             MsgBox("فاقد اطلاعات", MsgBoxStyle.Information, "پیام")
             Exit Sub
         End If
-        Dim txt_st As New Stimulsoft.Report.Components.StiText
+        Dim txt_st As StiText
 
         txt_st = StiReport1.GetComponentByName("Text_edare")
-        CType(txt_st, StiText).Text = Txt_edare.Text
+        txt_st.Text = Txt_edare.Text
 
         txt_st = StiReport1.GetComponentByName("Text_madrase")
-        CType(txt_st, StiText).Text = Txt_madrase.Text
+        txt_st.Text = Txt_madrase.Text
 
         txt_st = StiReport1.GetComponentByName("Text_dars")
-        CType(txt_st, StiText).Text = "نام درس: " & Txt_darss.Text
+        txt_st.Text = "نام درس: " & Txt_darss.Text
 
         txt_st = StiReport1.GetComponentByName("Text_reshte")
-        CType(txt_st, StiText).Text = "رشته: " & Txt_reshte.Text
+        txt_st.Text = "رشته: " & Txt_reshte.Text
 
         txt_st = StiReport1.GetComponentByName("Text_date")
-        CType(txt_st, StiText).Text = Txt_date.Text
+        txt_st.Text = Txt_date.Text
 
         txt_st = StiReport1.GetComponentByName("Text_time")
-        CType(txt_st, StiText).Text = Txt_time.Text
+        txt_st.Text = Txt_time.Text
 
         txt_st = StiReport1.GetComponentByName("Text_modat")
-        CType(txt_st, StiText).Text = Txt_modat.Text & " دقیقه"
+        txt_st.Text = Txt_modat.Text & " دقیقه"
 
         txt_st = StiReport1.GetComponentByName("Text_dabir")
-        CType(txt_st, StiText).Text = Txt_dabir.Text
+        txt_st.Text = Txt_dabir.Text
 
         txt_st = StiReport1.GetComponentByName("Text_paye")
-        CType(txt_st, StiText).Text = "پایه: " & Txt_paye.Text
+        txt_st.Text = "پایه: " & Txt_paye.Text
 
         Dim myfont As New Font("b nazanin", 12)
         txt_st = StiReport1.GetComponentByName("Text10")
@@ -273,12 +271,10 @@ Public Class Form1
         ' ایجاد گزارش
         StiReport1.Render()
 
-        Dim path As String = fil_save.FileName
-
         ' ذخیره گزارشها 
         word_export.ExportWord(StiReport1, fil_save.FileName)
         StiReport1.ResetRenderedState()
 
-        Process.Start("explorer.exe", "/select," & path)
+        Process.Start("explorer.exe", "/select," & fil_save.FileName)
     End Sub
 End Class
