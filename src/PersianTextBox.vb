@@ -189,8 +189,6 @@ Imports System.Drawing.Drawing2D
         If Fix(Number) = 0 Then Return "صفر"
         If Number < 0 Then
             Number *= -1
-        Else
-            Number = Number
         End If
         S = Trim(Str(Fix(Number)))
         K = CByte(Len(S))
@@ -210,7 +208,7 @@ Imports System.Drawing.Drawing2D
         c = False : S = ""
         For I = 1 To 5
             If Fa(I) <> 0 Then
-                Select Case CByte(I - 1)
+                Select Case I - 1
                     Case 0
                         S += num_to_text(CInt(Fa(I))) + " تريليون"
                         c = True
@@ -311,7 +309,7 @@ Imports System.Drawing.Drawing2D
     End Property
     ReadOnly Property TrimText() As String
         Get
-            Return Text.ToString.Trim
+            Return Text.Trim
         End Get
     End Property
 End Class
